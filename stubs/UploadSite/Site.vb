@@ -7,7 +7,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 
 Public Module Site
-    Public ReadOnly Files As New Concurrent.ConcurrentDictionary(Of String, Byte())
+    Private ReadOnly Files As New Concurrent.ConcurrentDictionary(Of String, Byte())
     Const Page As String = "<form id=""upload"" method=""post"" action=""/upload"" enctype=""multipart/form-data""><input type=""file"" id=""file_0"" name=""file_0""></form>" &
         "<script>function startupload() { document.getElementById('upload').submit(); }</script>"
 

@@ -48,8 +48,10 @@ Public Class SytarixTheme
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         e.Graphics.Clear(TransparencyKey)
-        e.Graphics.FillPath(New SolidBrush(BackColor), Round(New Rectangle(0, 0, Width, Height), NoRounding))
-        e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(45, 45, 45)), 1, 1, Width - 2, 32)
+        Using back As New SolidBrush(BackColor), strip As New SolidBrush(Color.FromArgb(45, 45, 45))
+            e.Graphics.FillPath(back, Round(New Rectangle(0, 0, Width, Height), NoRounding))
+            e.Graphics.FillRectangle(strip, 1, 1, Width - 2, 32)
+        End Using
         TextRenderer.DrawText(e.Graphics, Text, Font, New Point(10, 10), Color.White)
     End Sub
 
@@ -110,12 +112,26 @@ Public Class SytarixButton
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        e.Graphics.FillPath(New SolidBrush(Color.FromArgb(60, 60, 60)), SytarixContainer.Round(New Rectangle(0, 0, Width - 1, Height - 1), NoRounding))
-        If Not TypeOf Me Is SytarixTopButton Then TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, Color.White)
+        Using face As New SolidBrush(Color.FromArgb(60, 60, 60))
+            e.Graphics.FillPath(face, SytarixContainer.Round(New Rectangle(0, 0, Width - 1, Height - 1), NoRounding))
+        End Using
+        TextRenderer.DrawText(e.Graphics, Caption, Font, ClientRectangle, Color.White)
     End Sub
+
+    Protected Overridable ReadOnly Property Caption As String
+        Get
+            Return Text
+        End Get
+    End Property
 End Class
 
 ' A button of the title strip: the same face, without its Text.
 Public Class SytarixTopButton
     Inherits SytarixButton
+
+    Protected Overrides ReadOnly Property Caption As String
+        Get
+            Return ""
+        End Get
+    End Property
 End Class

@@ -59,7 +59,7 @@ Namespace Mono.WebKit
                 Case "Load" : r = True
                 Case "get_Navigation" : r = GetTransparentProxy()
                 Case "Go" : Go(a(0))
-                Case "get_Document" : r = Wrap(Target.Active)
+                Case "get_Document" : r = Wrap(CType(Target, IBrowsingContext).Active)
                 Case "GetElementById" : r = Wrap(CType(Target, IDocument).GetElementById(a(0)))
                 Case "get_DocumentElement" : r = Wrap(CType(Target, IDocument).DocumentElement)
                 Case "get_All" : r = Wrap(CType(Target, IElement).QuerySelectorAll("*"))

@@ -105,19 +105,26 @@ Public Class Form1Tests
         Assert.Empty(Application.OpenForms.OfType(Of Form3))
     End Sub
 
+    ' A cancelled file dialog (after which Mono reloads the page) leaves Browse working, and the answer page
+    ' takes a second file.
     <Fact>
-    Public Sub BrowseUploadAndGetLinkUploadTheChosenFile()
-        Dim file As String = IO.Path.GetTempFileName(), bytes As Byte() = {0, 1, 13, 10, 255, 45, 45}
-        IO.File.WriteAllBytes(file, bytes)
-        Answer(Sub(dialog)
-                   dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                   dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-               End Sub)
+    Public Sub BrowseUploadAndGetLinkUploadEachChosenFile()
+        Answer(Sub(dialog) dialog.Close())
         Click(Form.SytarixButton1)
-        Click(Form.SytarixButton2)
-        Click(Form.SytarixButton3)
-        Assert.StartsWith("http://www.multiupload.com/", Form.TextBox1.Text)
-        Assert.Equal(bytes, New Net.WebClient().DownloadData(Form.TextBox1.Text))
+        For Each bytes As Byte() In {New Byte() {0, 1, 13, 10, 255, 45, 45}, New Byte() {2}}
+            Dim file As String = IO.Path.GetTempFileName(), link As String = Form.TextBox1.Text
+            IO.File.WriteAllBytes(file, bytes)
+            Answer(Sub(dialog)
+                       dialog.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                       dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                   End Sub)
+            Click(Form.SytarixButton1)
+            Click(Form.SytarixButton2)
+            Click(Form.SytarixButton3)
+            Assert.NotEqual(link, Form.TextBox1.Text)
+            Assert.StartsWith("http://www.multiupload.com/", Form.TextBox1.Text)
+            Assert.Equal(bytes, New Net.WebClient().DownloadData(Form.TextBox1.Text))
+        Next
     End Sub
 
     <Fact>

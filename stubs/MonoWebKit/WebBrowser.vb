@@ -59,6 +59,7 @@ Namespace Mono.WebKit
                 Case "Load" : r = True
                 Case "get_Navigation" : r = GetTransparentProxy()
                 Case "Go" : Go(a(0))
+                Case "Reload" : Loaded(CType(Target, IBrowsingContext).Active?.Url)
                 Case "get_Document" : r = Wrap(CType(Target, IBrowsingContext).Active)
                 Case "GetElementById" : r = Wrap(CType(Target, IDocument).GetElementById(a(0)))
                 Case "get_DocumentElement" : r = Wrap(CType(Target, IDocument).DocumentElement)
@@ -89,6 +90,11 @@ Namespace Mono.WebKit
             Else
                 Task.Run(Function() context.OpenAsync(url)).Wait()
             End If
+            Loaded(url)
+        End Sub
+
+        ' Tells Mono that the page is loaded; after a Reload the page that is open stays as it is, chosen file and all.
+        Private Sub Loaded(ByVal url As String)
             Handlers("LoadStarted").DynamicInvoke(GetTransparentProxy(), New LoadStartedEventArgs(url, ""))
             Handlers("LoadFinished").DynamicInvoke(GetTransparentProxy(), New LoadFinishedEventArgs(url))
         End Sub

@@ -1,7 +1,7 @@
 ' A small working replacement for the upload site http://www.multiupload.com, which can't be reached here.
 ' It listens on 127.0.0.1 at the port given (8123 by default) and the program reaches it through http_proxy.
 ' GET / is the upload page; its startupload() posts the file input file_0; the upload is kept under a new id
-' and answered with its link; GET /<id> and the mirror forms GET /<XX>_<id> answer the kept bytes.
+' and answered with the upload page and its link; GET /<id> and the mirror forms GET /<XX>_<id> answer the kept bytes.
 Imports System.Net
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -41,7 +41,7 @@ Public Module Site
             Loop
             Dim id As String = Guid.NewGuid().ToString("N").Substring(0, 10)
             Files(id) = Upload(data, Match(head, "boundary=""?([^""\r]+)"))
-            body = Encoding.UTF8.GetBytes("<a href=""http://www.multiupload.com/" & id & """ target=""_blank"">http://www.multiupload.com/" & id & "</a>")
+            body = Encoding.UTF8.GetBytes(Page & "<a href=""http://www.multiupload.com/" & id & """ target=""_blank"">http://www.multiupload.com/" & id & "</a>")
         ElseIf path = "/" Then
             body = Encoding.UTF8.GetBytes(Page)
         ElseIf Not Files.TryGetValue(Regex.Replace(path, "^/([A-Z]{2}_)?", ""), body) Then

@@ -36,12 +36,13 @@ Public Class Form1Tests
         Raise(control, "OnClick", EventArgs.Empty)
     End Sub
 
-    ' Runs action on the next modal window (a message box or a file dialog) once it is open.
+    ' Runs action on the next modal window (a message box or a file dialog) once it is open; a file dialog once
+    ' it lists its folder, as Mono's listing thread fails when the dialog closes before it ends.
     Private Shared Sub Answer(ByVal action As Action(Of Form))
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If f.Modal Then timer.Stop() : action(f) : Return
+                                       If f.Modal AndAlso Not f.Controls.OfType(Of ListView).Any(Function(l) l.Items.Count = 0) Then timer.Stop() : action(f) : Return
                                    Next
                                End Sub
         timer.Start()

@@ -42,7 +42,7 @@ Public Class Form1Tests
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If f.Modal AndAlso Not f.Controls.OfType(Of ListView).Any(Function(l) l.Items.Count = 0) Then timer.Stop() : action(f) : Return
+                                       If f.Modal AndAlso f.Controls.OfType(Of ListView).All(Function(l) l.Items.Count > 0) Then timer.Stop() : action(f) : Return
                                    Next
                                End Sub
         timer.Start()

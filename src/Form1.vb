@@ -36,7 +36,7 @@ Public Class Form1
         ' no match the box keeps its old text.
         For Each link As HtmlElement In links
             If link.GetAttribute("href").Contains("http://www.multiupload.com/") And link.GetAttribute("target").Equals("_blank") Then
-                TextBox1.Text = (link.GetAttribute("href").ToString)
+                TextBox1.Text = link.GetAttribute("href")
             End If
         Next
     End Sub

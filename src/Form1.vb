@@ -54,20 +54,17 @@ Public Class Form1
 
         Form3.Show()
 
-        Dim str As String = TextBox1.Text
-        Dim str2 As String
+        Dim id As String = TextBox1.Text.Substring(27)
 
-        str2 = str.Substring(27)
-
-        Form3.TextBox18.Text = ("http://www.multiupload.com/MU_" & str2)
-        Form3.TextBox17.Text = ("http://www.multiupload.com/UK_" & str2)
-        Form3.TextBox16.Text = ("http://www.multiupload.com/UH_" & str2)
-        Form3.TextBox15.Text = ("http://www.multiupload.com/DF_" & str2)
-        Form3.TextBox14.Text = ("http://www.multiupload.com/HF_" & str2)
-        Form3.TextBox13.Text = ("http://www.multiupload.com/ZS_" & str2)
-        Form3.TextBox12.Text = ("http://www.multiupload.com/FC_" & str2)
-        Form3.TextBox11.Text = ("http://www.multiupload.com/FS_" & str2)
-        Form3.TextBox10.Text = ("http://www.multiupload.com/WU_" & str2)
+        Form3.TextBox18.Text = "http://www.multiupload.com/MU_" & id
+        Form3.TextBox17.Text = "http://www.multiupload.com/UK_" & id
+        Form3.TextBox16.Text = "http://www.multiupload.com/UH_" & id
+        Form3.TextBox15.Text = "http://www.multiupload.com/DF_" & id
+        Form3.TextBox14.Text = "http://www.multiupload.com/HF_" & id
+        Form3.TextBox13.Text = "http://www.multiupload.com/ZS_" & id
+        Form3.TextBox12.Text = "http://www.multiupload.com/FC_" & id
+        Form3.TextBox11.Text = "http://www.multiupload.com/FS_" & id
+        Form3.TextBox10.Text = "http://www.multiupload.com/WU_" & id
 
     End Sub
 
